@@ -1,0 +1,20 @@
+Imports TechTalk.Pro.VELNONIA.Playground.ClientFacade.KundenServiceProxy
+Imports TechTalk.Pro.VELNONIA.Playground.Common
+
+Public Class KundenFacade
+
+  Private Overloads Shared Function GetService() As KundenServiceClient
+    Return New KundenServiceClient
+  End Function
+
+  Public Shared Function GetPrivatKundeByKundenNr(ByVal KundenNr As Integer) As Kunde
+    ' Each call builds its own client, and Using disposes it even when the call throws.
+    Using client = GetService()
+      Logger.LogServiceInvocation(client, "GetKundeByKundenNr", "KundenNr = " & KundenNr)
+      Dim kunde = client.GetKundeByKundenNr(KundenNr)
+      ' The logged text comes from Kunde.ToString in DataClasses.vb.
+      Logger.LogServiceReturn(client, "GetKundeByKundenNr", "Return = " & kunde.ToString)
+      Return kunde
+    End Using
+  End Function
+End Class

@@ -1,0 +1,3 @@
+Public Class Tools
+
+End Class
