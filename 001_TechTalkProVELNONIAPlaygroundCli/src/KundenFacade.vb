@@ -12,7 +12,7 @@ Public Class KundenFacade
     Using client = GetService()
       Logger.LogServiceInvocation(client, "GetKundeByKundenNr", "KundenNr = " & KundenNr)
       Dim kunde = client.GetKundeByKundenNr(KundenNr)
-      ' The logged text comes from Kunde.ToString in DataClasses.vb.
+      ' The logged text comes from Kunde.ToString in Kunde.vb.
       Logger.LogServiceReturn(client, "GetKundeByKundenNr", "Return = " & kunde.ToString)
       Return kunde
     End Using

@@ -20,7 +20,7 @@ Public MustInherit Class LoggerBase
 
     exception = exception.InnerException
     While exception IsNot Nothing
-      exceptionInfo += "InnerException:" + Environment.NewLine + GetExceptionInfo(exception)
+      exceptionInfo += Environment.NewLine + "InnerException:" + Environment.NewLine + GetExceptionInfo(exception)
       exception = exception.InnerException
     End While
 

@@ -103,6 +103,7 @@ Public Class MainForm
 
   Private Sub ShowLogProviderInfo()
     lblLoggerInfo.Text = String.Format("Aktueller Logging Provider: {0}", Logger.Provider)
+    lblLoggerInfo.Visible = True
   End Sub
 
   Private Sub MyApplication_ShutDown(ByVal Sender As Object, ByVal e As EventArgs)

@@ -93,6 +93,14 @@ Namespace KundenServiceProxy
         End Sub
     End Class
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0"),  _
+     System.ServiceModel.ServiceContractAttribute(ConfigurationName:="KundenServiceProxy.IKundenService")>  _
+    Public Interface IKundenService
+        
+        <System.ServiceModel.OperationContractAttribute()>  _
+        Function GetKundeByKundenNr(ByVal KundenNr As Integer) As TechTalk.Pro.VELNONIA.Playground.ClientFacade.KundenServiceProxy.Kunde
+    End Interface
+    
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0")>  _
     Partial Public Class KundenServiceClient
