@@ -7,7 +7,7 @@ Public Module Program
   ''' </summary>
   Public Sub Main(ByVal args As String())
     Dim adresse = If(args.Length > 0, args(0), ConfigurationManager.AppSettings("adresse"))
-    Dim host = StartHost(adresse)
+    StartHost(adresse)
     Console.WriteLine("KundenService (Stand-in) hört auf {0}; Strg+C beendet.", adresse)
     Threading.Thread.Sleep(Threading.Timeout.Infinite)
   End Sub
