@@ -3,7 +3,7 @@ Imports TechTalk.Pro.VELNONIA.Playground.Common
 
 Public Class KundenFacade
 
-  Private Overloads Shared Function GetService() As KundenServiceClient
+  Private Shared Function GetService() As KundenServiceClient
     Return New KundenServiceClient
   End Function
 
