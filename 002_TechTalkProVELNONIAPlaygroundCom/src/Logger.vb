@@ -26,7 +26,7 @@ Public Class Logger
   Public Shared ReadOnly Property Provider As LoggingProvider
     Get
       ' Cached after the first read, so the setting is read once.
-      If Not Logger._loggingProvider.HasValue = True Then
+      If Not Logger._loggingProvider.HasValue Then
         Logger._loggingProvider = GetLoggingProviderFromString(ConfigurationManager.AppSettings("useLogger"))
       End If
       Return Logger._loggingProvider.Value
