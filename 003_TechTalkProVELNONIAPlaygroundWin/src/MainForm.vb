@@ -30,7 +30,7 @@ Public Class MainForm
   End Sub
 
   Private Sub txtKundenNr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtKundenNr.KeyPress
-    If (e.KeyChar = Chr(13)) Then
+    If (e.KeyChar = ControlChars.Cr) Then
       SearchKunde()
     End If
   End Sub
